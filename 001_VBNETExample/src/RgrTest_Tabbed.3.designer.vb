@@ -1,0 +1,62 @@
+Partial Class RgrTest_Tabbed
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents btnLB_GetIndex_Addr As System.Windows.Forms.Button
+    Private WithEvents btnLB_BlinkLED_SN As System.Windows.Forms.Button
+    Private WithEvents btnLB_BlinkLED_Addr As System.Windows.Forms.Button
+    Private WithEvents btnLB_BlinkLED_Idx As System.Windows.Forms.Button
+    Private WithEvents lblLB_WillAddressConflict As System.Windows.Forms.Label
+    Private WithEvents udLB_WillAddressConflict As System.Windows.Forms.NumericUpDown
+    Private WithEvents btnLB_WillAddressConflict As System.Windows.Forms.Button
+    Private WithEvents lblLB_AddressConflictExists As System.Windows.Forms.Label
+    Private WithEvents btnLB_AddressConflictExists As System.Windows.Forms.Button
+    Private WithEvents udLB_ChangeAddress_NewAddress As System.Windows.Forms.NumericUpDown
+    Private WithEvents btnLB_ChangeAddress As System.Windows.Forms.Button
+    Private WithEvents udLB_SetAddress_Idx_Address As System.Windows.Forms.NumericUpDown
+    Private WithEvents btnLB_SetAddress_Idx As System.Windows.Forms.Button
+    Private WithEvents lblLB_GetAddress_Idx As System.Windows.Forms.Label
+    Private WithEvents btnLB_GetAddress_Idx As System.Windows.Forms.Button
+    Private WithEvents lblLB_GetAddress_SN As System.Windows.Forms.Label
+    Private WithEvents btnLB_GetAddress_SN As System.Windows.Forms.Button
+    Private WithEvents tabInitCW As System.Windows.Forms.TabPage
+    Private WithEvents lblLB_GetAverages As System.Windows.Forms.Label
+    Private WithEvents lblLB_SetFrequency As System.Windows.Forms.Label
+    Private WithEvents ckPulsePF As System.Windows.Forms.CheckBox
+    Private WithEvents ckCWPF As System.Windows.Forms.CheckBox
+    Private WithEvents cboLB_SetMeasurementPowerUnits As System.Windows.Forms.ComboBox
+    Private WithEvents lblSetMeasPowerUnits_Parm As System.Windows.Forms.Label
+    Private WithEvents lblLB_GetMeasurementPowerUnits As System.Windows.Forms.Label
+    Private WithEvents btnLB_GetMeasurementPowerUnits As System.Windows.Forms.Button
+    Private WithEvents lblLB_SetMeasurementPowerUnits As System.Windows.Forms.Label
+    Private WithEvents btnLB_SetMeasurementPowerUnits As System.Windows.Forms.Button
+    Private WithEvents lblLB_GetAverages_Parm As System.Windows.Forms.Label
+    Private WithEvents lblLB_SetAverages_Parm As System.Windows.Forms.Label
+    Private WithEvents txtLB_GetAverages As System.Windows.Forms.TextBox
+    Private WithEvents txtLB_SetAverages As System.Windows.Forms.TextBox
+    Private WithEvents btnLB_GetAverages As System.Windows.Forms.Button
+    Private WithEvents lblLB_SetAverages As System.Windows.Forms.Label
+    Private WithEvents btnLB_SetAverages As System.Windows.Forms.Button
+    Private WithEvents lblLB_GetFrequency_Parm As System.Windows.Forms.Label
+    Private WithEvents lblLB_SetFrequency_Parm As System.Windows.Forms.Label
+    Private WithEvents txtLB_GetFrequency As System.Windows.Forms.TextBox
+    Private WithEvents txtLB_SetFrequency As System.Windows.Forms.TextBox
+    Private WithEvents lblLB_GetFrequency As System.Windows.Forms.Label
+    Private WithEvents btnLB_GetFrequency As System.Windows.Forms.Button
+    Private WithEvents btnLB_SetFrequency As System.Windows.Forms.Button
+    Private WithEvents cbLB_MeasurePulse As System.Windows.Forms.CheckBox
+    Private WithEvents lblLB_MeasurePulse As System.Windows.Forms.Label
+    Private WithEvents btnLB_MeasurePulse As System.Windows.Forms.Button
+    Private WithEvents cbLB_MeasureCW As System.Windows.Forms.CheckBox
+    Private WithEvents lblLB_MeasureCW As System.Windows.Forms.Label
+    Private WithEvents btnLB_MeasureCW As System.Windows.Forms.Button
+    Private WithEvents lblLB_InitializeSensor_SN As System.Windows.Forms.Label
+    Private WithEvents lblLB_InitializeSensor_Addr As System.Windows.Forms.Label
+    Private WithEvents lblLB_InitializeSensor_Idx As System.Windows.Forms.Label
+    Private WithEvents btnLB_InitializeSensor_SN As System.Windows.Forms.Button
+    Private WithEvents btnLB_InitializeSensor_Addr As System.Windows.Forms.Button
+    Private WithEvents btnLB_InitializeSensor_Idx As System.Windows.Forms.Button
+    Private WithEvents tabMeasSettings_1 As System.Windows.Forms.TabPage
+    Private WithEvents lblLB_SetResponse As System.Windows.Forms.Label
+    Private WithEvents lblLB_SetPulseReference As System.Windows.Forms.Label
+
+End Class
