@@ -1088,7 +1088,7 @@ namespace Dallaren_TestHarness
                         lblLB_MeasurePulse.Text = string.Format("Pulse={0:E} V,  Peak={1:E} V, CW={2:E} V, DC={3:F}%,", Pulse, Peak, CW, DutyCycle * 100);
                         break;
                     case LB_API2_Declarations.PWR_UNITS.W:
-                        lblLB_MeasurePulse.Text = string.Format("Pulse={0:E} W,  Peak={1:E} W, CW={2:E} WBm, DC={3:F}%,", Pulse, Peak, CW, DutyCycle* 100);
+                        lblLB_MeasurePulse.Text = string.Format("Pulse={0:E} W,  Peak={1:E} W, CW={2:E} W, DC={3:F}%,", Pulse, Peak, CW, DutyCycle* 100);
                         break;
                 }
 
