@@ -348,15 +348,16 @@ static double lin(double d) { return pow(10, d / 10) / 1000; }
 static double corr(const Sensor *s)     /* offset and frequency response, dB */
 {
     double c = s->offOn ? s->off : 0;
-    const ResponsePoints *r = s->rsp;
-    int i, n = s->nRsp;
-    if (s->rspOn && n > 0) {
-        if (s->freq <= r[0].Freq) c += r[0].Corr;
-        else if (s->freq >= r[n - 1].Freq) c += r[n - 1].Corr;
-        else for (i = 1; i < n; i++) if (s->freq <= r[i].Freq) {
-            c += r[i - 1].Corr + (r[i].Corr - r[i - 1].Corr) * (s->freq - r[i - 1].Freq) / (r[i].Freq - r[i - 1].Freq);
-            break;
+    const ResponsePoints *r = s->rsp, *lo = NULL, *hi = NULL;
+    int i;
+    if (s->rspOn && s->nRsp > 0) {      /* the points may come in any order */
+        for (i = 0; i < s->nRsp; i++) {
+            if (r[i].Freq <= s->freq && (!lo || r[i].Freq > lo->Freq)) lo = &r[i];
+            if (r[i].Freq >= s->freq && (!hi || r[i].Freq < hi->Freq)) hi = &r[i];
         }
+        if (!lo) lo = hi;
+        if (!hi) hi = lo;
+        c += hi->Freq == lo->Freq ? lo->Corr : lo->Corr + (hi->Corr - lo->Corr) * (s->freq - lo->Freq) / (hi->Freq - lo->Freq);
     }
     return c;
 }
@@ -512,45 +513,46 @@ int LB_IsDeviceInUse_Idx(int idx) { Sensor *s = byIdx(idx); return s ? s->init :
 int LB_IsDeviceMine_Idx(int idx) { Sensor *s = byIdx(idx); return s ? s->init : -1; }
 
 /* ---- stored settings: Set stores (when the value is acceptable), Get returns it ---- */
+static int in(int v, int first, int last) { return v >= first && v <= last; }  /* an enum's value: others are refused */
 #define SG(SETF, GETF, T, F, OK) \
     int SETF(int addr, T v) { Sensor *s = byAddr(addr); if (!s || !(OK)) return -1; s->F = v; return 1; } \
     int GETF(int addr, T *v) { Sensor *s = byAddr(addr); if (!s) return -1; *v = s->F; return 1; }
 SG(LB_SetFrequency, LB_GetFrequency, double, freq, 1)
-SG(LB_SetMeasurementPowerUnits, LB_GetMeasurementPowerUnits, PWR_UNITS, units, v >= DBM && v <= DBREL)
+SG(LB_SetMeasurementPowerUnits, LB_GetMeasurementPowerUnits, PWR_UNITS, units, in(v, DBM, DBREL))
 SG(LB_SetAverages, LB_GetAverages, int, avgs, 1)
-SG(LB_SetAntiAliasingEnabled, LB_GetAntiAliasingEnabled, FEATURE_STATE, aa, 1)
-SG(LB_SetAutoPulseEnabled, LB_GetAutoPulseEnabled, FEATURE_STATE, autoPls, 1)
+SG(LB_SetAntiAliasingEnabled, LB_GetAntiAliasingEnabled, FEATURE_STATE, aa, in(v, ST_OFF, ST_ON))
+SG(LB_SetAutoPulseEnabled, LB_GetAutoPulseEnabled, FEATURE_STATE, autoPls, in(v, ST_OFF, ST_ON))
 SG(LB_SetPulseCriteria, LB_GetPulseCriteria, double, crit, v > 0 && v <= 100)
-SG(LB_SetDutyCycleEnabled, LB_GetDutyCycleEnabled, FEATURE_STATE, dcOn, 1)
+SG(LB_SetDutyCycleEnabled, LB_GetDutyCycleEnabled, FEATURE_STATE, dcOn, in(v, ST_OFF, ST_ON))
 SG(LB_SetDutyCyclePerCent, LB_GetDutyCyclePerCent, double, dcPct, v > 0 && v <= 100)
-SG(LB_SetOffsetEnabled, LB_GetOffsetEnabled, FEATURE_STATE, offOn, 1)
+SG(LB_SetOffsetEnabled, LB_GetOffsetEnabled, FEATURE_STATE, offOn, in(v, ST_OFF, ST_ON))
 SG(LB_SetOffset, LB_GetOffset, double, off, 1)
-SG(LB_SetResponseEnabled, LB_GetResponseEnabled, FEATURE_STATE, rspOn, 1)
-SG(LB_SetLimitEnabled, LB_GetLimitEnabled, LIMIT_STYLE, lim, 1)
-SG(LB_SetTTLTriggerInEnabled, LB_GetTTLTriggerInEnabled, FEATURE_STATE, ttlInOn, 1)
-SG(LB_SetTTLTriggerInInverted, LB_GetTTLTriggerInInverted, FEATURE_STATE, ttlInInv, 1)
+SG(LB_SetResponseEnabled, LB_GetResponseEnabled, FEATURE_STATE, rspOn, in(v, ST_OFF, ST_ON))
+SG(LB_SetLimitEnabled, LB_GetLimitEnabled, LIMIT_STYLE, lim, in(v, LIMITS_OFF, DOUBLE_SIDED))
+SG(LB_SetTTLTriggerInEnabled, LB_GetTTLTriggerInEnabled, FEATURE_STATE, ttlInOn, in(v, ST_OFF, ST_ON))
+SG(LB_SetTTLTriggerInInverted, LB_GetTTLTriggerInInverted, FEATURE_STATE, ttlInInv, in(v, ST_OFF, ST_ON))
 SG(LB_SetTTLTriggerInTimeOut, LB_GetTTLTriggerInTimeOut, int, ttlInTo, 1)
-SG(LB_SetTTLTriggerOutEnabled, LB_GetTTLTriggerOutEnabled, FEATURE_STATE, ttlOutOn, 1)
-SG(LB_SetTTLTriggerOutInverted, LB_GetTTLTriggerOutInverted, FEATURE_STATE, ttlOutInv, 1)
-SG(LB_SetRecorderOutEnabled, LB_GetRecorderOutEnabled, FEATURE_STATE, recOn, 1)
+SG(LB_SetTTLTriggerOutEnabled, LB_GetTTLTriggerOutEnabled, FEATURE_STATE, ttlOutOn, in(v, ST_OFF, ST_ON))
+SG(LB_SetTTLTriggerOutInverted, LB_GetTTLTriggerOutInverted, FEATURE_STATE, ttlOutInv, in(v, ST_OFF, ST_ON))
+SG(LB_SetRecorderOutEnabled, LB_GetRecorderOutEnabled, FEATURE_STATE, recOn, in(v, ST_OFF, ST_ON))
 SG(PP_SetTraceAvgs, PP_GetTraceAvgs, int, trAvgs, 1)
-SG(PP_SetAvgMode, PP_GetAvgMode, AVG_MODE, avgMode, 1)
+SG(PP_SetAvgMode, PP_GetAvgMode, AVG_MODE, avgMode, in(v, AVG_OFF, AVG_ON))
 SG(PP_SetTriggerLevel, PP_GetTriggerLevel, double, trigLvl, 1)
-SG(PP_SetTriggerSoure, PP_GetTriggerSoure, TRIGGER_SOURCE, trigSrc, 1)
-SG(PP_SetFilter, PP_GetFilter, FLT_CO_FREQ, flt, 1)
-SG(PP_SetPoles, PP_GetPoles, FLT_POLES, poles, 1)
+SG(PP_SetTriggerSoure, PP_GetTriggerSoure, TRIGGER_SOURCE, trigSrc, in(v, INT_AUTO_LEVEL, EXT_TTL))
+SG(PP_SetFilter, PP_GetFilter, FLT_CO_FREQ, flt, in(v, FLT_UNK, FLT_10MHZ))
+SG(PP_SetPoles, PP_GetPoles, FLT_POLES, poles, in(v, ONE_POLE, TWO_POLE))
 SG(PP_SetSweepDelay, PP_GetSweepDelay, int, swDly, v >= 0)
-SG(PP_SetSweepDelayMode, PP_GetSweepDelayMode, int, swDlyMode, 1)
+SG(PP_SetSweepDelayMode, PP_GetSweepDelayMode, int, swDlyMode, in(v, 0, 1))
 SG(PP_SetSweepTime, PP_GetSweepTime, int, swTime, v > 0)
-SG(PP_SetTriggerOut, PP_GetTriggerOut, TRIGGER_OUT_MODE, trigOut, 1)
+SG(PP_SetTriggerOut, PP_GetTriggerOut, TRIGGER_OUT_MODE, trigOut, in(v, TRG_OUT_DISABLED, TRG_OUT_ENABLED))
 SG(PP_SetTimeOut, PP_GetTimeOut, int, tmo, 1)
-SG(PP_SetAutoTimeOutMode, PP_GetAutoTimeOutMode, FEATURE_STATE, autoTmo, 1)
+SG(PP_SetAutoTimeOutMode, PP_GetAutoTimeOutMode, FEATURE_STATE, autoTmo, in(v, ST_OFF, ST_ON))
 SG(PP_SetMeasurementThreshold, PP_GetMeasurementThreshold, double, thresh, 1)
 
 int LB_SetCWReference(int addr, double ref, PWR_UNITS units)
 {
     Sensor *s = byAddr(addr);
-    if (!s) return -1;
+    if (!s || !in(units, DBM, DBREL)) return -1;
     s->cwRef = ref; s->cwRefU = units;
     return 1;
 }
@@ -564,7 +566,7 @@ int LB_GetCWReference(int addr, double *ref, PWR_UNITS *units)
 int LB_SetPulseReference(int addr, double pulseRef, double peakRef, double avgRef, double dcRef, PWR_UNITS units)
 {
     Sensor *s = byAddr(addr);
-    if (!s) return -1;
+    if (!s || !in(units, DBM, DBREL)) return -1;
     s->plsRef = pulseRef; s->pkRef = peakRef; s->avgRef = avgRef; s->dcRef = dcRef; s->plsRefU = units;
     return 1;
 }
@@ -593,7 +595,7 @@ int LB_GetResponse(int addr, ResponsePoints *pts, int *count)
 int LB_SetSingleSidedLimit(int addr, double limit, PWR_UNITS units, SS_RULE rule)
 {
     Sensor *s = byAddr(addr);
-    if (!s) return -1;
+    if (!s || !in(units, DBM, DBREL) || !in(rule, PASS_LT, PASS_GTE)) return -1;
     s->ssLim = limit; s->ssU = units; s->ssRule = rule;
     return 1;
 }
@@ -607,7 +609,7 @@ int LB_GetSingleSidedLimit(int addr, double *limit, PWR_UNITS *units, SS_RULE *r
 int LB_SetDoubleSidedLimit(int addr, double lower, double upper, PWR_UNITS units, DS_RULE rule)
 {
     Sensor *s = byAddr(addr);
-    if (!s) return -1;
+    if (!s || !in(units, DBM, DBREL) || !in(rule, PASS_BETWEEN_EXC, PASS_OUTSIDE_INC)) return -1;
     s->dsLo = lower; s->dsHi = upper; s->dsU = units; s->dsRule = rule;
     return 1;
 }
@@ -621,7 +623,7 @@ int LB_GetDoubleSidedLimit(int addr, double *lower, double *upper, PWR_UNITS *un
 int LB_SetRecorderOutSetup(int addr, double level0V, double level1V, PWR_UNITS units)
 {
     Sensor *s = byAddr(addr);
-    if (!s) return -1;
+    if (!s || !in(units, DBM, DBREL)) return -1;
     s->rec0 = level0V; s->rec1 = level1V; s->recU = units;
     return 1;
 }
@@ -806,7 +808,7 @@ static Marker *mkr(int addr, int m, Sensor **sp)   /* a marker on an analysis tr
 int PP_SetMarkerMode(int addr, int m, MARKER_MODE mode)
 {
     Sensor *s = byAddr(addr);
-    if (!s || m < 0 || m >= NMKR || mode < MKR_OFF || mode > DELTA_MKR) return -1;
+    if (!s || m < 0 || m >= NMKR || !in(mode, MKR_OFF, DELTA_MKR)) return -1;
     s->mk[m].mode = mode;
     return 1;
 }

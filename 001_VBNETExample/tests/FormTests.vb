@@ -18,4 +18,12 @@ Public Class FormTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CloseButtonClosesTheWindow()
+        Using f = Open("tabInitCW")
+            Click(f, "btnClose")
+            Assert.True(f.IsDisposed)
+        End Using
+    End Sub
+
 End Class

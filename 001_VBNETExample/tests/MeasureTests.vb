@@ -85,6 +85,26 @@ Public Class MeasureTests
         End Using
     End Sub
 
+    ' Ticking the boxes starts the CW and pulse timers; unticking them stops the readings.
+    <Fact>
+    Public Sub CWAndPulseMeasurementsRepeatByTheirTimers()
+        Using f = Open("tabInitCW")
+            Init(f, 0)
+            Dim shown = Function() Txt(f, "lblLB_MeasureCW") & " | " & Txt(f, "lblLB_MeasurePulse")
+            Const READINGS As String = "-16.4343 | Pls: -10.380  Pk: -9.985  Avg: -16.434  DC: 24.790  CrF: 6.449"
+            Put(f, "lblLB_MeasureCW", "")
+            Put(f, "lblLB_MeasurePulse", "")
+            Put(f, "cbLB_MeasureCW", True)
+            Put(f, "cbLB_MeasurePulse", True)
+            Assert.True(WaitFor(Function() shown() = READINGS, 5000), shown())
+            Put(f, "cbLB_MeasureCW", False)
+            Put(f, "cbLB_MeasurePulse", False)
+            Put(f, "lblLB_MeasureCW", "")
+            Put(f, "lblLB_MeasurePulse", "")
+            Assert.False(WaitFor(Function() shown() <> " | ", 600), shown())
+        End Using
+    End Sub
+
     ' The pulse power, -10.380, is judged against -10.5 .. -10.3.
     <Fact>
     Public Sub PulseMeasurementPassFailAgainstADoubleSidedLimit()

@@ -128,21 +128,21 @@ Public Class SettingsTests
         End Using
     End Sub
 
-    ' The table's corrections become 2 dB at 1 MHz and 6 dB at 18 GHz; enabled, the reading at
-    ' the midpoint frequency, 9.0005 GHz, gains 4 dB.
+    ' Points of 1 dB at 1 GHz and 3 dB at 3 GHz are added after the stored 0 dB at 1 MHz and
+    ' 18 GHz; enabled, the reading at 2.4 GHz, between the added points, gains 2.4 dB.
     <Fact>
     Public Sub ResponseThroughItsDialogAndResponseEnabled()
         Using f = Open("tabMeasSettings_1")
             Try
                 Init(f, 1)
-                Put(f, "txtLB_SetFrequency", "9000500000")
+                Put(f, "txtLB_SetFrequency", "2400000000")
                 Click(f, "btnLB_SetFrequency")
                 Tab(f, "tabMeasSettings_1")
                 Dim shown As New List(Of String)
                 OnDialog = Sub(d)
                                Dim g As DataGridView = C(d, "dgvResponse")
-                               g.Rows(0).Cells(1).Value = 2.0
-                               g.Rows(1).Cells(1).Value = 6.0
+                               g.Rows.Add(1000000000.0, 1.0)
+                               g.Rows.Add(3000000000.0, 3.0)
                                Click(d, "btnOK")
                            End Sub
                 Click(f, "btnLB_SetResponse")
@@ -155,10 +155,10 @@ Public Class SettingsTests
                            End Sub
                 Click(f, "btnLB_SetResponse")
                 Assert.Equal("Cancelled", Txt(f, "lblLB_SetResponse"))
-                Assert.Equal({"1000000:2", "18000000000:6"}, shown)
+                Assert.Equal({"1000000:0", "18000000000:0", "1000000000:1", "3000000000:3"}, shown)
                 SetGet(f, "cboLB_SetResponseEnabled", 1, "btnLB_SetResponseEnabled", "btnLB_GetResponseEnabled")
                 Assert.Equal({"ST_ON", "ST_ON"}, {Txt(f, "lblLB_SetResponseEnabled"), Txt(f, "lblLB_GetResponseEnabled")})
-                Assert.Equal("-2.4343", CW(f))
+                Assert.Equal("-4.0343", CW(f))
             Finally
                 LB_SetResponseEnabled(ADDR, FEATURE_STATE.ST_OFF)
             End Try

@@ -104,6 +104,16 @@ Friend Module Ui
         Click(f, "btnLB_InitializeSensor_Addr")
     End Sub
 
+    ''' <summary>Lets timers and messages run until done() or ms pass; returns done().</summary>
+    Function WaitFor(done As Func(Of Boolean), ms As Integer) As Boolean
+        Dim deadline = Now.AddMilliseconds(ms)
+        Do Until done() OrElse Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return done()
+    End Function
+
     ''' <summary>Takes one CW reading (measurement tab) and returns the label's text.</summary>
     Function CW(f As Control) As String
         Tab(f, "tabInitCW")

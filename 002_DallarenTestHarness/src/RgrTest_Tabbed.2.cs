@@ -963,8 +963,8 @@ namespace Dallaren_TestHarness
 
         /// <summary>
         /// Reads a single CW value, together with a pass/fail result when the checkbox is ticked. A
-        /// unit missing from the switch leaves the label unchanged. A failed read also leaves the
-        /// label as is, for example still showing the wait message set by the caller.
+        /// failed read leaves the label as is, for example still showing the wait message set by
+        /// the caller.
         /// </summary>
         private void MeasCW()
         {
@@ -992,11 +992,17 @@ namespace Dallaren_TestHarness
                     case LB_API2_Declarations.PWR_UNITS.DBM:
                         lblLB_MeasureCW.Text = string.Format("{0:F} dBm", CW);
                         break;
+                    case LB_API2_Declarations.PWR_UNITS.DBMV:
+                        lblLB_MeasureCW.Text = string.Format("{0:F} dBmV", CW);
+                        break;
                     case LB_API2_Declarations.PWR_UNITS.DBREL:
                         lblLB_MeasureCW.Text = string.Format("{0:F} dB (rel)", CW);
                         break;
                     case LB_API2_Declarations.PWR_UNITS.DBUV:
                         lblLB_MeasureCW.Text = string.Format("{0:F} dBuV", CW);
+                        break;
+                    case LB_API2_Declarations.PWR_UNITS.DBV:
+                        lblLB_MeasureCW.Text = string.Format("{0:F} dBV", CW);
                         break;
                     case LB_API2_Declarations.PWR_UNITS.DBW:
                         lblLB_MeasureCW.Text = string.Format("{0:F} dBW", CW);
@@ -1075,11 +1081,17 @@ namespace Dallaren_TestHarness
                     case LB_API2_Declarations.PWR_UNITS.DBM:
                         lblLB_MeasurePulse.Text = string.Format("Pulse={0:F} dBm,  Peak={1:F} dBm, CW={2:F} dBm, DC={3:F}%,", Pulse, Peak, CW, DutyCycle * 100);
                         break;
+                    case LB_API2_Declarations.PWR_UNITS.DBMV:
+                        lblLB_MeasurePulse.Text = string.Format("Pulse={0:F} dBmV,  Peak={1:F} dBmV, CW={2:F} dBmV, DC={3:F}%,", Pulse, Peak, CW, DutyCycle * 100);
+                        break;
                     case LB_API2_Declarations.PWR_UNITS.DBREL:
                         lblLB_MeasurePulse.Text = string.Format("Pulse={0:F} dB,  Peak={1:F} dB, CW={2:F} dB, DC={3:F}%,", Pulse, Peak, CW, DutyCycle * 100);
                         break;
                     case LB_API2_Declarations.PWR_UNITS.DBUV:
                         lblLB_MeasurePulse.Text = string.Format("Pulse={0:F} dBuV,  Peak={1:F} dBuV, CW={2:F} dBuV, DC={3:F}%,", Pulse, Peak, CW, DutyCycle * 100);
+                        break;
+                    case LB_API2_Declarations.PWR_UNITS.DBV:
+                        lblLB_MeasurePulse.Text = string.Format("Pulse={0:F} dBV,  Peak={1:F} dBV, CW={2:F} dBV, DC={3:F}%,", Pulse, Peak, CW, DutyCycle * 100);
                         break;
                     case LB_API2_Declarations.PWR_UNITS.DBW:
                         lblLB_MeasurePulse.Text = string.Format("Pulse={0:F} dBW,  Peak={1:F} dBW, CW={2:F} dBW, DC={3:F}%,", Pulse, Peak, CW, DutyCycle * 100);

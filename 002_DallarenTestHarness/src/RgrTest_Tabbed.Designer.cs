@@ -5049,7 +5049,7 @@ namespace Dallaren_TestHarness
             0,
             0});
             this.udAverages.Minimum = new decimal(new int[] {
-            1,
+            2,
             0,
             0,
             0});

@@ -32,7 +32,7 @@ namespace Dallaren_TestHarness.Tests
                 ListBox l = Ui.Get<ListBox>(f, "lstDiagRslt");
                 Ui.Check(f, "chkLog2File", false);
                 Ui.Check(f, "chkLogToList", true);
-                Ui.SetValue(f, "udAverages", 10);
+                Ui.SetValue(f, "udAverages", Ui.Get<NumericUpDown>(f, "udAverages").Minimum);
                 PP.Press(f, "btnLB_DiagCW");
                 Assert.Single(l.Items);
                 AssertDiagLine(l.Items[0].ToString());

@@ -78,12 +78,12 @@ namespace Dallaren_TestHarness.Tests
         {
             Ui.Run("tabInitCW", f =>
             {
-                Ready(f, 1);
+                Ready(f, 4);
                 Assert.Equal("Success", Ui.Text(f, "lblLB_SetMeasurementPowerUnits"));
                 Ui.Click(f, "btnLB_GetMeasurementPowerUnits");
-                Assert.Equal("Units = DBW", Ui.Text(f, "lblLB_GetMeasurementPowerUnits"));
+                Assert.Equal("Units = DBMV", Ui.Text(f, "lblLB_GetMeasurementPowerUnits"));
                 Ui.Click(f, "btnLB_MeasureCW");
-                Assert.Equal("-46.43 dBW", Ui.Text(f, "lblLB_MeasureCW"));
+                Assert.Equal("30.56 dBmV", Ui.Text(f, "lblLB_MeasureCW"));
                 Ready(f, 0);
             });
         }
@@ -146,6 +146,16 @@ namespace Dallaren_TestHarness.Tests
                 {
                     LB_API2_Declarations.LB_SetLimitEnabled(1, LB_API2_Declarations.LIMIT_STYLE.LIMITS_OFF);
                 }
+            });
+        }
+
+        [Fact]
+        public void CloseButtonClosesTheWindow()
+        {
+            Ui.Run(null, f =>
+            {
+                Ui.Click(f, "btnCloseAll");
+                Assert.True(f.IsDisposed);
             });
         }
 

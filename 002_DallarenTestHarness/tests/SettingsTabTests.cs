@@ -144,6 +144,8 @@ namespace Dallaren_TestHarness.Tests
         [Fact]
         public void Limits_StyleSingleAndDoubleSided() => Settings("tabLimits", f =>
         {
+            Ui.Click(f, "btnLB_SetLimitEnabled");    // no style chosen: the driver refuses (enum)(-1)
+            Assert.Equal("Failed", Ui.Text(f, "lblLB_SetLimitEnabled_Rslt"));
             Ui.Pick(f, "cboLB_SetLimitEnabled_State", 2);
             Ui.Click(f, "btnLB_SetLimitEnabled");
             Assert.Equal("Success", Ui.Text(f, "lblLB_SetLimitEnabled_Rslt"));
