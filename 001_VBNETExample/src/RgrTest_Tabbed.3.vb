@@ -274,6 +274,7 @@ Partial Public Class RgrTest_Tabbed
         Else
             lblLB_SetPulseReference.Text = MSG_CANCELLED
         End If
+        refFrm.Dispose()
 
     End Sub
 
@@ -323,6 +324,10 @@ Partial Public Class RgrTest_Tabbed
         ' The first element is passed, not the array, so the call sees the start of the buffer
         ' together with the capacity in cnt.
         rc = LB_GetResponse(currAddr, rspPts(0), cnt)
+        If rc <= 0 Then
+            lblLB_SetResponse.Text = MSG_FAILURE
+            Exit Sub
+        End If
         ' Trims the array to the cnt value left after the call, so the dialog only gets that many
         ' points.
         ReDim Preserve rspPts(cnt - 1)
@@ -334,10 +339,10 @@ Partial Public Class RgrTest_Tabbed
         If rspFrm.DialogResult = System.Windows.Forms.DialogResult.OK Then
             rspPts = rspFrm.Response
             ' The length of the edited array is sent as the point count. The dialog can therefore
-            ' add or remove points.
+            ' add or remove points; with none left there is no first element, and nothing is sent.
             goodPts = rspPts.Length
             ' As with the read, the buffer goes in as its first element together with the count.
-            rc = LB_SetResponse(currAddr, rspPts(0), goodPts)
+            rc = If(goodPts > 0, LB_SetResponse(currAddr, rspPts(0), goodPts), 0)
             If rc > 0 Then
                 lblLB_SetResponse.Text = MSG_SUCCESS
             Else
@@ -346,6 +351,7 @@ Partial Public Class RgrTest_Tabbed
         Else
             lblLB_SetResponse.Text = MSG_CANCELLED
         End If
+        rspFrm.Dispose()
     End Sub
 
     Private Sub btnLB_SetLimitEnabled_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLB_SetLimitEnabled.Click
@@ -412,6 +418,10 @@ Partial Public Class RgrTest_Tabbed
         val = udSetSingleSidedLimit.Value
         ' The rule is the combo index taken as an SS_RULE, so the combo order must match that
         ' enum.
+        If cboSetSingleSidedLimit_Rule.SelectedIndex < 0 Then
+            lblSetSingleSidedLimit.Text = MSG_ERROR
+            Exit Sub
+        End If
         rule = cboSetSingleSidedLimit_Rule.SelectedIndex
         rc = LB_SetSingleSidedLimit(currAddr, val, units, rule)
         If rc > 0 Then
@@ -438,6 +448,10 @@ Partial Public Class RgrTest_Tabbed
             MessageBox.Show("Upper limit must be greater than lower limit", "Double Sided Limit", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' The rule is the combo index taken as a DS_RULE. The units are fixed at DBM.
+            If cboLB_SetDoubleSidedLimit_Rule.SelectedIndex < 0 Then
+                lblLB_SetDoubleSidedLimit.Text = MSG_ERROR
+                Exit Sub
+            End If
             rule = cboLB_SetDoubleSidedLimit_Rule.SelectedIndex
             rc = LB_SetDoubleSidedLimit(currAddr, ll, ul, units, rule)
             If rc > 0 Then

@@ -156,6 +156,13 @@ Public Class SettingsTests
                 Click(f, "btnLB_SetResponse")
                 Assert.Equal("Cancelled", Txt(f, "lblLB_SetResponse"))
                 Assert.Equal({"1000000:0", "18000000000:0", "1000000000:1", "3000000000:3"}, shown)
+                ' With every row deleted nothing is sent: a failure, and the stored points stay.
+                OnDialog = Sub(d)
+                               CType(C(d, "dgvResponse"), DataGridView).Rows.Clear()
+                               Click(d, "btnOK")
+                           End Sub
+                Click(f, "btnLB_SetResponse")
+                Assert.Equal("Failure", Txt(f, "lblLB_SetResponse"))
                 SetGet(f, "cboLB_SetResponseEnabled", 1, "btnLB_SetResponseEnabled", "btnLB_GetResponseEnabled")
                 Assert.Equal({"ST_ON", "ST_ON"}, {Txt(f, "lblLB_SetResponseEnabled"), Txt(f, "lblLB_GetResponseEnabled")})
                 Assert.Equal("-4.0343", CW(f))

@@ -64,11 +64,13 @@ namespace Dallaren_TestHarness
                 }
                 else
                 {
+                    sensDesc = new LB_API2_Declarations.SDByte[0];
                     lstLB_SensorList.Items.Add(MSG_ERROR_START + status.ToString());
                 }
             }
             else
             {
+                sensDesc = new LB_API2_Declarations.SDByte[0];
                 lstLB_SensorList.Items.Add(MSG_NO_SENSOR_CONNECTED);
             }
         }
@@ -95,8 +97,8 @@ namespace Dallaren_TestHarness
             {
                 // The selection only maps onto sensDesc when the list holds exactly one row per
                 // descriptor. After an error or a "no sensor" message the list has one row that is
-                // not a sensor, and the lengths differ unless the array also has length 1. If
-                // sensDesc is still null, the exception is swallowed by the empty catch below.
+                // not a sensor, and sensDesc is emptied, so the lengths differ. If sensDesc is
+                // still null, the catch below shows the exception.
                 if (sensDesc.Length == lstLB_SensorList.Items.Count)
                 {
                     if (lstLB_SensorList.SelectedIndex >= 0)
@@ -230,6 +232,7 @@ namespace Dallaren_TestHarness
             }
             catch (Exception ex)
             {
+                MessageBox.Show("Error selecting sensor: " + ex.Message);
             }
         }
 
@@ -963,8 +966,7 @@ namespace Dallaren_TestHarness
 
         /// <summary>
         /// Reads a single CW value, together with a pass/fail result when the checkbox is ticked. A
-        /// failed read leaves the label as is, for example still showing the wait message set by
-        /// the caller.
+        /// failed read shows a failure.
         /// </summary>
         private void MeasCW()
         {
@@ -1025,6 +1027,8 @@ namespace Dallaren_TestHarness
                     lblLB_MeasureCW.Text = lblLB_MeasureCW.Text + " - " + pf.ToString();
                 }
             }
+            else
+                lblLB_MeasureCW.Text = MSG_FAILED;
         }
 
 

@@ -593,7 +593,7 @@ namespace Dallaren_TestHarness
 
 			// A read-back from the sensor must match the values just written before success is
 			// shown; a set call that returned without error is not enough on its own.
-			if ((unitsCheck == units) && (pulseCheck == pulse) && (peakCheck == peak) && (dcRefCheck == dcRef) && (unitsCheck == units))
+			if ((unitsCheck == units) && (pulseCheck == pulse) && (peakCheck == peak) && (avgCheck == avg) && (dcRefCheck == dcRef))
 				lblLB_SetPulseReference.Text = MSG_SUCCESS;
 			else
 				lblLB_SetPulseReference.Text = MSG_FAILED;

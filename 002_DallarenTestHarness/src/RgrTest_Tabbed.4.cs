@@ -164,10 +164,11 @@ namespace Dallaren_TestHarness
         private void btnCopy_Click_1(object sender, EventArgs e)
         {
             lstPP_GetTrace.Items.Clear();
+            sb = new StringBuilder();
 
-            // trAry and sb are both created by btnPP_GetTrace_Click. Before any trace has been
-            // taken, trAry.GetLength(0) here or sb.Append below would fail, so a capture must run
-            // first.
+            // trAry is created by btnPP_GetTrace_Click. Before any trace has been taken,
+            // trAry.GetLength(0) here would fail, so a capture must run first. sb starts empty on
+            // each copy, so the clipboard gets the trace's rows once.
             if (trAry.GetLength(0) > 0)
             {
                 PointF[] lines = new PointF[trAry.GetLength(0)];
@@ -181,8 +182,6 @@ namespace Dallaren_TestHarness
                 for (int i = 0; i < trAry.GetLength(0); i++)
                 {
                     lstPP_GetTrace.Items.Add(String.Format("{0,6:d}{1,12:F3}", i, trAry[i]));
-                    // sb is only reset when a new trace is captured, so each copy of the same
-                    // trace appends another full set of rows to the clipboard text.
                     sb.Append(i);
                     // Each row is "index<TAB>value<LF>", so the text pastes into a spreadsheet as
                     // two columns.
@@ -241,14 +240,14 @@ namespace Dallaren_TestHarness
                 crit = (double)udPP_GetPeaks_Idx_PkCrit_Mkrs.Value;
                 threshold = (double)udPP_GetPeaks_Idx_MeasThresh_Mkrs.Value;
 
-                retVal = LB_API2_Declarations.LB_SetPulseCriteria(addr, crit);
-                // A failure here only sets the label. The threshold call below still runs and
-                // overwrites the label, so a failed criteria set can end up showing success.
-                if (retVal < 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
+                int critVal = LB_API2_Declarations.LB_SetPulseCriteria(addr, crit);
+                // A failure here only sets the label. The threshold call below still runs, and
+                // success is shown only when both calls succeeded.
+                if (critVal < 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
 
                 retVal = LB_API2_Declarations.PP_SetMeasurementThreshold(addr, threshold);
                 if (retVal < 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
-                else lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_SUCCESS;
+                else if (critVal >= 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_SUCCESS;
             }
             else
                 lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
@@ -655,8 +654,12 @@ namespace Dallaren_TestHarness
             double val = 0;
             int addr = currAddr;
             int idx = currMarkerIdx;
-            // retVal is not checked, so a failed read shows the initial 0 as "0.0 dBm".
             int retVal = LB_API2_Declarations.PP_GetMarkerAmp(addr, idx, ref val);
+            if (retVal < 1)
+            {
+                this.lblGetMarkerAmp.Text = MSG_FAILED;
+                return;
+            }
 
             this.lblGetMarkerAmp.Text = val.ToString("##0.0## dBm");
             this.tt.SetToolTip(this.lblGetMarkerAmp, "Amp = " + val.ToString("##0.0## dBm"));
@@ -667,8 +670,12 @@ namespace Dallaren_TestHarness
             double val = 0;
             int addr = currAddr;
             int idx = currMarkerIdx;
-            // retVal is not checked here either; a failure shows as 0.0 dBm.
             int retVal = LB_API2_Declarations.PP_GetMarkerDeltaAmp(addr, idx, ref val);
+            if (retVal < 1)
+            {
+                this.lblGetMarkerDeltaAmp.Text = MSG_FAILED;
+                return;
+            }
 
             this.lblGetMarkerDeltaAmp.Text = val.ToString("##0.0## dBm");
             this.tt.SetToolTip(this.lblGetMarkerDeltaAmp, "Amp = " + val.ToString("##0.0## dBm"));
@@ -825,15 +832,18 @@ namespace Dallaren_TestHarness
         private void btnDraw_Click(object sender, System.EventArgs e)
         {
             int i;
+            Graphics gC = null;
+            Pen traceStyle = null;
+            Pen guageStyle = null;
 
             try
             {
                 // Drawing goes straight onto the control's surface, so the plot is lost the next
                 // time pbTrace repaints.
-                Graphics gC = pbTrace.CreateGraphics();
+                gC = pbTrace.CreateGraphics();
 
-                Pen traceStyle = new Pen(Color.Black);
-                Pen guageStyle = new Pen(Color.Gray);
+                traceStyle = new Pen(Color.Black);
+                guageStyle = new Pen(Color.Gray);
 
                 gC.Clear(this.pbTrace.BackColor);
                 // The transforms are appended, so the 20 unit shift is applied first, then the
@@ -880,14 +890,16 @@ namespace Dallaren_TestHarness
                 {
                     gC.DrawLine(guageStyle, space * i, 20, space * i, -80);
                 }
-
-                traceStyle.Dispose();
-                guageStyle.Dispose();
-                gC.Dispose();
             }
             catch (System.Exception)
             {
                 MessageBox.Show("Error occurred while drawing trace...did you take a trace?");
+            }
+            finally
+            {
+                if (traceStyle != null) traceStyle.Dispose();
+                if (guageStyle != null) guageStyle.Dispose();
+                if (gC != null) gC.Dispose();
             }
         }
 
@@ -897,9 +909,7 @@ namespace Dallaren_TestHarness
             double avgP = 0;
             int retVal = LB_API2_Declarations.PP_GetTraceAvgPower(addr, ref avgP);
 
-            // Unlike most handlers, only a zero return counts as failure here, so negative return
-            // codes would still print the value.
-            if (retVal != 0)
+            if (retVal > 0)
                 this.lblPP_GetTraceAvgPower.Text = String.Format("{0:F3} dBm", avgP);
             else
                 this.lblPP_GetTraceAvgPower.Text = MSG_FAILED;
@@ -912,7 +922,7 @@ namespace Dallaren_TestHarness
             double pulseP = 0;
             int retVal = LB_API2_Declarations.PP_GetTracePulsePower(addr, ref pulseP);
 
-            if (retVal != 0)
+            if (retVal > 0)
                 this.lblPP_GetTracePulsePower.Text = String.Format("{0:F3} dBm", pulseP);
             else
                 this.lblPP_GetTracePulsePower.Text = MSG_FAILED;
@@ -924,7 +934,7 @@ namespace Dallaren_TestHarness
             double crestFactor = 0;
             int retVal = LB_API2_Declarations.PP_GetTraceCrestFactor(addr, ref crestFactor);
 
-            if (retVal != 0)
+            if (retVal > 0)
                 this.lblPP_GetTraceCrestFactor.Text = String.Format("{0:F3} dB", crestFactor);
             else
                 this.lblPP_GetTraceCrestFactor.Text = MSG_FAILED;
@@ -936,7 +946,7 @@ namespace Dallaren_TestHarness
             double highP = 0;
             int retVal = LB_API2_Declarations.PP_GetTracePkPwr(addr, ref highP);
 
-            if (retVal != 0)
+            if (retVal > 0)
                 this.lblPP_GetTracePkPwr.Text = String.Format("{0:F3} dBm", highP);
             else
                 this.lblPP_GetTracePkPwr.Text = MSG_FAILED;

@@ -837,12 +837,12 @@ else
 		{
 			string ccode = @"
 int addr = currAddr;
-LB_API2_Declarations.AVG_MODE avgMode = LB_API2_Declarations.AVG_MODE.AVG_OFF;
-int rslt = LB_API2_Declarations.PP_GetAvgMode(addr, ref avgMode);
+LB_API2_Declarations.FEATURE_STATE timeOutState = LB_API2_Declarations.FEATURE_STATE.ST_ON;
+int rslt = LB_API2_Declarations.PP_GetAutoTimeOutMode(addr, ref timeOutState);
 if (rslt < 1)
-    lblPP_GetAvgMode.Text = MSG_FAILED;
+    lblPP_GetTimeOutMode.Text = MSG_FAILED;
 else
-    lblPP_GetAvgMode.Text = avgMode.ToString() + "" : "" + MSG_SUCCESS;
+    lblPP_GetTimeOutMode.Text = timeOutState.ToString() + "" : Success"";
 ";
 			if ((chkAddCode.Checked) && (frm != null))
 				frm.AppendText (ccode);
@@ -862,8 +862,9 @@ else
 
 		private void tmrContSweep2_Tick(object sender, System.EventArgs e)
 		{
-			// The continuous-sweep timer is stopped before a trace is fetched from this tick.
-			tmrContSweep.Enabled = false;
+			// This timer is stopped before a trace is fetched from this tick; btnPP_GetTrace_Click
+			// starts it again while "Draw the next sweep" is checked.
+			tmrContSweep2.Enabled = false;
 			btnPP_GetTrace_Click (new object(), new System.EventArgs());
 		}
 

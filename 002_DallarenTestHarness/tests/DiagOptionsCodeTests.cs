@@ -231,7 +231,7 @@ namespace Dallaren_TestHarness.Tests
                     Assert.Contains("LB_API2_Declarations.PP_SetAutoTimeOutMode(addr, swpTimeOutMode);", txt.Text);
                     PP.Press(f, "btnPP_GetTimeOutMode");
                     Assert.Equal("ST_OFF : Success", Ui.Text(f, "lblPP_GetTimeOutMode"));
-                    Assert.Contains("lblPP_GetAvgMode.Text = avgMode.ToString() + \" : \" + MSG_SUCCESS;", txt.Text);
+                    Assert.Contains("LB_API2_Declarations.PP_GetAutoTimeOutMode(addr, ref timeOutState);", txt.Text);
 
                     code.Close();
                     Application.DoEvents();

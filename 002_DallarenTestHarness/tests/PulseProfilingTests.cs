@@ -258,7 +258,8 @@ namespace Dallaren_TestHarness.Tests
                 Assert.InRange(max - tr.Min(), 45, 52);
                 Assert.InRange(tr.Count(v => v > max - 1), 115, 125);
                 Assert.True(tr[10] > max - 1 && tr[60] < max - 40 && tr[110] > max - 1);
-                // the clipboard gets "index<TAB>amplitude" rows
+                // the clipboard gets "index<TAB>amplitude" rows, once however often it is copied
+                PP.Press(f, "btnCopy");
                 string[] rows = Clipboard.GetText().Split(new[] { '\n' }, StringSplitOptions.RemoveEmptyEntries);
                 Assert.Equal(500, rows.Length);
                 for (int i = 0; i < 500; i += 50)
