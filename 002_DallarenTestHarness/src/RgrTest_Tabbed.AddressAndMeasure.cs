@@ -27,7 +27,7 @@ namespace Dallaren_TestHarness
             chkAddCode.Checked = false;
         }
 
-        private void button1_Click(object sender, EventArgs e)
+        private void btnCloseAll_Click(object sender, EventArgs e)
         {
             Close();
         }

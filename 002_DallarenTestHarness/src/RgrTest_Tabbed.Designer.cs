@@ -633,7 +633,7 @@ namespace Dallaren_TestHarness
             this.btnCloseAll.TabIndex = 97;
             this.btnCloseAll.Text = "Close";
             this.btnCloseAll.UseVisualStyleBackColor = true;
-            this.btnCloseAll.Click += new System.EventHandler(this.button1_Click);
+            this.btnCloseAll.Click += new System.EventHandler(this.btnCloseAll_Click);
             // 
             // tabMain
             // 
@@ -3767,7 +3767,7 @@ namespace Dallaren_TestHarness
             this.btnPP_SetTimeOutMode.Text = "PP_SetAutoTimeOutMode( )";
             this.btnPP_SetTimeOutMode.TextAlign = System.Drawing.ContentAlignment.MiddleLeft;
             this.btnPP_SetTimeOutMode.UseVisualStyleBackColor = true;
-            this.btnPP_SetTimeOutMode.Click += new System.EventHandler(this.button52_Click);
+            this.btnPP_SetTimeOutMode.Click += new System.EventHandler(this.btnPP_SetTimeOutMode_Click);
             // 
             // cboPP_SetTimeOutMode
             // 
@@ -3944,7 +3944,7 @@ namespace Dallaren_TestHarness
             this.btnPP_GetTraceAvgPower.Text = "PP_GetTraceAvgPower( )";
             this.btnPP_GetTraceAvgPower.TextAlign = System.Drawing.ContentAlignment.MiddleLeft;
             this.btnPP_GetTraceAvgPower.UseVisualStyleBackColor = true;
-            this.btnPP_GetTraceAvgPower.Click += new System.EventHandler(this.button2_Click);
+            this.btnPP_GetTraceAvgPower.Click += new System.EventHandler(this.btnPP_GetTraceAvgPower_Click);
             // 
             // lblPP_GetTraceAvgPower
             // 
@@ -4028,7 +4028,7 @@ namespace Dallaren_TestHarness
             this.btnCopy.Text = "List && copy trace";
             this.btnCopy.TextAlign = System.Drawing.ContentAlignment.MiddleLeft;
             this.btnCopy.UseVisualStyleBackColor = true;
-            this.btnCopy.Click += new System.EventHandler(this.btnCopy_Click_1);
+            this.btnCopy.Click += new System.EventHandler(this.btnCopy_Click);
             // 
             // lstPP_GetTrace
             // 

@@ -809,7 +809,7 @@ namespace Dallaren_TestHarness
 				button50.PerformClick ();
 		}
 
-		private void button52_Click(object sender, System.EventArgs e)
+		private void btnPP_SetTimeOutMode_Click(object sender, System.EventArgs e)
 		{
 			string ccode = @"
 int addr = currAddr;

@@ -161,7 +161,7 @@ namespace Dallaren_TestHarness
             #endregion Auto Draw
         }
 
-        private void btnCopy_Click_1(object sender, EventArgs e)
+        private void btnCopy_Click(object sender, EventArgs e)
         {
             lstPP_GetTrace.Items.Clear();
             sb = new StringBuilder();
@@ -903,7 +903,7 @@ namespace Dallaren_TestHarness
             }
         }
 
-        private void button2_Click(object sender, EventArgs e)
+        private void btnPP_GetTraceAvgPower_Click(object sender, EventArgs e)
         {
             int addr = currAddr;
             double avgP = 0;
