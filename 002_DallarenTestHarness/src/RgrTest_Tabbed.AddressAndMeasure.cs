@@ -597,8 +597,8 @@ namespace Dallaren_TestHarness
                 int Year = 0;
                 int Month = 0;
                 int Day = 0;
-                int StatusOrWillconflict = LB_API2_Declarations.LB_GetCalDueDate(SN, ref Year, ref Month, ref Day);
-                if (StatusOrWillconflict > 0)
+                int Status = LB_API2_Declarations.LB_GetCalDueDate(SN, ref Year, ref Month, ref Day);
+                if (Status > 0)
                 {
                     lblLB_GetCalDueDate.Text = string.Format("{0:D2}/", Month) + string.Format("{0:D2}/", Day) + string.Format("{0:D2}", Year);
                 }
@@ -619,8 +619,8 @@ namespace Dallaren_TestHarness
             LB_API2_Declarations.MODEL_NUMBER MN = LB_API2_Declarations.MODEL_NUMBER.MNUknwn;
             try
             {
-                int StatusOrAddress = LB_API2_Declarations.LB_GetModelNumber_SN(SN, ref MN);
-                if (StatusOrAddress >= 1)
+                int Status = LB_API2_Declarations.LB_GetModelNumber_SN(SN, ref MN);
+                if (Status >= 1)
                 {
                     lblLB_GetModelNumber_SN.Text = MN.ToString();
                 }
@@ -639,8 +639,8 @@ namespace Dallaren_TestHarness
         {
             int Idx = currIdx;
             LB_API2_Declarations.MODEL_NUMBER MN = LB_API2_Declarations.MODEL_NUMBER.MNUknwn;
-            int StatusOrAddress = LB_API2_Declarations.LB_GetModelNumber_Idx(Idx, ref MN);
-            if (StatusOrAddress >= 1)//SUCCESS
+            int Status = LB_API2_Declarations.LB_GetModelNumber_Idx(Idx, ref MN);
+            if (Status >= 1)//SUCCESS
             {
                 lblLB_GetModelNumber_Idx.Text = MN.ToString();
             }//SUCCESS
@@ -704,8 +704,8 @@ namespace Dallaren_TestHarness
                 int Addr = currAddr;
                 LB_API2_Declarations.MODEL_NUMBER MN = LB_API2_Declarations.MODEL_NUMBER.MNUknwn;
 
-                int StatusOrAddress = LB_API2_Declarations.LB_GetModelNumber_Addr(Addr, ref MN);
-                if (StatusOrAddress >= 1)//SUCCESS
+                int Status = LB_API2_Declarations.LB_GetModelNumber_Addr(Addr, ref MN);
+                if (Status >= 1)//SUCCESS
                 {
                     lblLB_GetModelNumber_Addr.Text = MN.ToString();
                 }//SUCCESS

@@ -466,15 +466,15 @@ namespace Dallaren_TestHarness
 
 		private void btnGetMarkerPosition_Click(object sender, System.EventArgs e)
 		{
-			int cnt;
+			int rslt;
 			double amp = 0.0;
 			int addr = currAddr;
 			int mrkr = currMarkerIdx;
 			int pos = 0;
-			cnt = LB_API2_Declarations.PP_GetMarkerPosition (addr, mrkr, ref pos);
-			if (cnt > 0) {
-				cnt = LB_API2_Declarations.PP_GetMarkerAmp (addr, mrkr, ref amp);
-				if (cnt > 0)
+			rslt = LB_API2_Declarations.PP_GetMarkerPosition (addr, mrkr, ref pos);
+			if (rslt > 0) {
+				rslt = LB_API2_Declarations.PP_GetMarkerAmp (addr, mrkr, ref amp);
+				if (rslt > 0)
 					lblGetMarkerPosition.Text = pos.ToString () + "  " + amp.ToString ("##0.0##");
 				else
 					lblGetMarkerPosition.Text = MSG_FAILED;
@@ -487,11 +487,11 @@ namespace Dallaren_TestHarness
 			int addr = currAddr;
 			int mrkr = currMarkerIdx;
 			double pos = 0.0;
-			int cnt = LB_API2_Declarations.PP_GetMarkerPositionTime (addr, mrkr, ref pos);
-			if (cnt > 0) {
+			int rslt = LB_API2_Declarations.PP_GetMarkerPositionTime (addr, mrkr, ref pos);
+			if (rslt > 0) {
 				double amp = 0.0;
-				cnt = LB_API2_Declarations.PP_GetMarkerAmp (addr, mrkr, ref amp);
-				if (cnt > 0) {
+				rslt = LB_API2_Declarations.PP_GetMarkerAmp (addr, mrkr, ref amp);
+				if (rslt > 0) {
 					lblGetMarkerTime.Text = pos.ToString ("##0.00### usec") + ":   " + amp.ToString ("##0.0##");
 				} else
 					lblGetMarkerTime.Text = MSG_FAILED;
@@ -565,11 +565,11 @@ namespace Dallaren_TestHarness
 			int addr = currAddr;
 			int mrkr = currMarkerIdx;
 			double pos = 0.0;
-			int cnt = LB_API2_Declarations.PP_GetMarkerDeltaTime (addr, mrkr, ref pos);
-			if (cnt > 0) {
+			int rslt = LB_API2_Declarations.PP_GetMarkerDeltaTime (addr, mrkr, ref pos);
+			if (rslt > 0) {
 				double amp = 0.0;
-				cnt = LB_API2_Declarations.PP_GetMarkerDeltaAmp (addr, mrkr, ref amp);
-				if (cnt > 0) {
+				rslt = LB_API2_Declarations.PP_GetMarkerDeltaAmp (addr, mrkr, ref amp);
+				if (rslt > 0) {
 					lblGetDeltaMarkerTime.Text = pos.ToString ("##0.00### usec") + ":   " + amp.ToString ("##0.0##");
 				} else
 					lblGetDeltaMarkerTime.Text = MSG_FAILED;
@@ -593,15 +593,15 @@ namespace Dallaren_TestHarness
 			if (lbIsSenCon >= 1) {
                 int lbIni = LB_API2_Declarations.LB_InitializeSensor_Addr(addr);
 			    if (lbIni >= 1) {
-					int rslt = LB_API2_Declarations.PP_GetTraceLength (addr);
-					if (rslt > 0) {
+					int tLen = LB_API2_Declarations.PP_GetTraceLength (addr);
+					if (tLen > 0) {
 						int numPts = 0;
 						// The buffer is sized from the reported trace length, and only the first
 						// numPts entries are displayed.
-						trAry = new double[rslt];
-						lbIni = LB_API2_Declarations.PP_GetTrace (addr, ref trAry [0], rslt, ref numPts);
+						trAry = new double[tLen];
+						lbIni = LB_API2_Declarations.PP_GetTrace (addr, ref trAry [0], tLen, ref numPts);
 						if (!(lbIni < 1)) {
-							lblPP_GetTrace.Text = string.Format(MSG_GET_TRACE_SUCCEEDED, addr, (long)rslt, numPts);
+							lblPP_GetTrace.Text = string.Format(MSG_GET_TRACE_SUCCEEDED, addr, (long)tLen, numPts);
 							lstPP_GetTrace.Items.Clear ();
 							lstPP_GetTrace.Items.Add ("  Idx      Amp(dBm)");
 							for (int i = 0; i < numPts; ++i) {
@@ -773,8 +773,8 @@ namespace Dallaren_TestHarness
 		{
 			int addr = currAddr;
 			int timeOut = 0;
-			int cnt = LB_API2_Declarations.PP_GetTimeOut (addr, ref timeOut);
-			if (cnt < 1)
+			int rslt = LB_API2_Declarations.PP_GetTimeOut (addr, ref timeOut);
+			if (rslt < 1)
 				lblPP_GetTimeOut.Text = MSG_FAILED;
 			else {
 				lblPP_GetTimeOut.Text = timeOut.ToString();

@@ -118,11 +118,11 @@ namespace Dallaren_TestHarness
 			double limit = (double) udSetSingleSidedLimit.Value;
 			LB_API2_Declarations.PWR_UNITS units =  LB_API2_Declarations.PWR_UNITS.DBM;
 			// The rule comes from the combo index, so the items must stay in SS_RULE order.
-			LB_API2_Declarations.SS_RULE SS_RULE  = (LB_API2_Declarations.SS_RULE)cboSetSingleSidedLimit_Rule.SelectedIndex;
+			LB_API2_Declarations.SS_RULE rule  = (LB_API2_Declarations.SS_RULE)cboSetSingleSidedLimit_Rule.SelectedIndex;
 			
 			int retval; 
 
-			retval = LB_API2_Declarations.LB_SetSingleSidedLimit(addr, limit, units, SS_RULE);
+			retval = LB_API2_Declarations.LB_SetSingleSidedLimit(addr, limit, units, rule);
 
 			if (retval > 0)
 			{
@@ -139,17 +139,17 @@ namespace Dallaren_TestHarness
 			int addr = currAddr;
 			double limit = 0;
 			LB_API2_Declarations.PWR_UNITS units =  LB_API2_Declarations.PWR_UNITS.DBM;
-			LB_API2_Declarations.SS_RULE SS_RULE = LB_API2_Declarations.SS_RULE.PASS_GT;
+			LB_API2_Declarations.SS_RULE rule = LB_API2_Declarations.SS_RULE.PASS_GT;
 
 			int retval; 
 
-			retval = LB_API2_Declarations.LB_GetSingleSidedLimit(addr, ref limit, ref units, ref SS_RULE);
+			retval = LB_API2_Declarations.LB_GetSingleSidedLimit(addr, ref limit, ref units, ref rule);
 
 			if (retval > 0)
 			{
 				// The limit is shown to two decimals, with the units and rule the sensor returned.
 				// For example, -10.5 in DBM with PASS_GT shows as "-10.50 DBM:  PASS_GT".
-				lblGetSingleSidedLimit.Text = String.Format("{0:F2} ", limit) + units.ToString() + ":  " + SS_RULE.ToString();
+				lblGetSingleSidedLimit.Text = String.Format("{0:F2} ", limit) + units.ToString() + ":  " + rule.ToString();
 			}
 			else
 			{
@@ -166,11 +166,11 @@ namespace Dallaren_TestHarness
 			// The double-sided rule also comes from the combo index, so the items must stay in
 			// DS_RULE order. The lower and upper limits are sent as entered and are not ordered
 			// here.
-			LB_API2_Declarations.DS_RULE DS_RULE  = (LB_API2_Declarations.DS_RULE)cboLB_SetDoubleSidedLimit_Rule.SelectedIndex;
+			LB_API2_Declarations.DS_RULE rule  = (LB_API2_Declarations.DS_RULE)cboLB_SetDoubleSidedLimit_Rule.SelectedIndex;
 
 			int retval; 
 
-			retval = LB_API2_Declarations.LB_SetDoubleSidedLimit(addr, lowerLimit, upperLimit, units, DS_RULE);
+			retval = LB_API2_Declarations.LB_SetDoubleSidedLimit(addr, lowerLimit, upperLimit, units, rule);
 
 			if (retval > 0)
 			{
@@ -189,16 +189,16 @@ namespace Dallaren_TestHarness
 			double lowerLimit = 0;
 			double upperLimit = 0;
 			LB_API2_Declarations.PWR_UNITS units =  LB_API2_Declarations.PWR_UNITS.DBM;
-			LB_API2_Declarations.DS_RULE DS_RULE = LB_API2_Declarations.DS_RULE.PASS_BETWEEN_EXC;
+			LB_API2_Declarations.DS_RULE rule = LB_API2_Declarations.DS_RULE.PASS_BETWEEN_EXC;
 			int retval; 
 
-			retval = LB_API2_Declarations.LB_GetDoubleSidedLimit(addr, ref lowerLimit, ref upperLimit, ref units, ref DS_RULE);
+			retval = LB_API2_Declarations.LB_GetDoubleSidedLimit(addr, ref lowerLimit, ref upperLimit, ref units, ref rule);
 		
 			if (retval > 0)
 			{
 				lblGetDoubleSidedLimit.Text = "LL: " + String.Format("{0:F2}", lowerLimit) +
 					"  UL: " + String.Format("{0:F2}", upperLimit) +
-					"  " + units.ToString() + "  : " + DS_RULE.ToString();
+					"  " + units.ToString() + "  : " + rule.ToString();
 				lblGetDoubleSidedLimit_Rslt.Text = MSG_SUCCESS;
 			}
 			else
@@ -241,15 +241,15 @@ namespace Dallaren_TestHarness
 			int addr = currAddr;
 			// ST_OFF is only an initial value for the ref parameter; it is displayed only after a
 			// successful call.
-			LB_API2_Declarations.FEATURE_STATE newStatus =  LB_API2_Declarations.FEATURE_STATE.ST_OFF;
+			LB_API2_Declarations.FEATURE_STATE state =  LB_API2_Declarations.FEATURE_STATE.ST_OFF;
 			
 			int retval; 
 
-			retval = LB_API2_Declarations.LB_GetAntiAliasingEnabled(addr, ref newStatus);
+			retval = LB_API2_Declarations.LB_GetAntiAliasingEnabled(addr, ref state);
 
 			if (retval > 0)
 			{
-				lblLB_GetAntiAliasing.Text = newStatus.ToString() + ": Success";
+				lblLB_GetAntiAliasing.Text = state.ToString() + ": Success";
 			}
 			else
 			{

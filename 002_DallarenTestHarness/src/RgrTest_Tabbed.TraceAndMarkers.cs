@@ -240,14 +240,14 @@ namespace Dallaren_TestHarness
                 crit = (double)udPP_GetPeaks_Idx_PkCrit_Mkrs.Value;
                 threshold = (double)udPP_GetPeaks_Idx_MeasThresh_Mkrs.Value;
 
-                int critVal = LB_API2_Declarations.LB_SetPulseCriteria(addr, crit);
+                int critRetVal = LB_API2_Declarations.LB_SetPulseCriteria(addr, crit);
                 // A failure here only sets the label. The threshold call below still runs, and
                 // success is shown only when both calls succeeded.
-                if (critVal < 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
+                if (critRetVal < 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
 
                 retVal = LB_API2_Declarations.PP_SetMeasurementThreshold(addr, threshold);
                 if (retVal < 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
-                else if (critVal >= 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_SUCCESS;
+                else if (critRetVal >= 0) lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_SUCCESS;
             }
             else
                 lblPP_CurrTrace2AnalysisTrace_Mrks.Text = MSG_FAILED;
