@@ -1,4 +1,3 @@
-using Dallaren_TestHarness;
 using System;
 using System.Windows.Forms;
 using System.Text;
@@ -83,7 +82,6 @@ namespace Dallaren_TestHarness
 
         private void lstLB_SensorList_SelectedIndexChanged(System.Object sender, System.EventArgs e)
         {
-            string desc;
             int Status;
             int Year = 0;
             int Month = 0;
@@ -684,7 +682,6 @@ namespace Dallaren_TestHarness
                 Byte[] SerNo = new Byte[6];
 
                 int StatusOrLength = LB_API2_Declarations.LB_GetSerNo_Addr(Addr, ref SerNo[0]);
-                lblLB_GetSerNo_Addr.Text = AsciiEncoding.GetString(SerNo);
                 if (StatusOrLength >= 1)//SUCCESS
                     lblLB_GetSerNo_Addr.Text = AsciiEncoding.GetString(SerNo);
                 else//FAILURE

@@ -601,7 +601,7 @@ namespace Dallaren_TestHarness
 						trAry = new double[tLen];
 						lbIni = LB_API2_Declarations.PP_GetTrace (addr, ref trAry [0], tLen, ref numPts);
 						if (!(lbIni < 1)) {
-							lblPP_GetTrace.Text = string.Format(MSG_GET_TRACE_SUCCEEDED, addr, (long)tLen, numPts);
+							lblPP_GetTrace.Text = string.Format(MSG_GET_TRACE_SUCCEEDED, addr, tLen, numPts);
 							lstPP_GetTrace.Items.Clear ();
 							lstPP_GetTrace.Items.Add ("  Idx      Amp(dBm)");
 							for (int i = 0; i < numPts; ++i) {
@@ -633,7 +633,7 @@ namespace Dallaren_TestHarness
 			// combo must hold at least 10 items, each a valid integer.
 			int swpTmIdx = (int)(10f * Microsoft.VisualBasic.VBMath.Rnd ());
 			cboSetSweepTime.SelectedIndex = swpTmIdx;
-			int swpTm = System.Convert.ToInt32(cboSetSweepTime.Items[cboSetSweepTime.SelectedIndex].ToString());
+			int swpTm = System.Convert.ToInt32(cboSetSweepTime.Items[cboSetSweepTime.SelectedIndex]);
 			rslt = LB_API2_Declarations.PP_SetSweepTime(addr, swpTm);
 			if (rslt < 1)
 				lblSetSweepTime.Text = MSG_FAILED;
@@ -672,13 +672,10 @@ namespace Dallaren_TestHarness
 					rslt = LB_API2_Declarations.PP_GetTraceLength(addr);
 					if (rslt > 0) {
 						int numPts = 0;
-						double mx = 0.0;
 						// PP_GetTrace fills the array starting at its first element, with space
 						// for rslt points. numPts reports how many points were actually filled.
 						trAry = new double[rslt];
 						rslt = LB_API2_Declarations.PP_GetTrace(addr, ref trAry[0], rslt, ref numPts);
-						for (int i = trAry.GetLowerBound(0); i <= trAry.GetUpperBound(0);  i++)
-							mx = trAry[i];
 						// Only the trace read counts toward the pass and fail totals. Errors in
 						// connection, initialization or trace length are shown in the pass label
 						// and do not increase either counter.

@@ -3,7 +3,6 @@ using System.Windows.Forms;
 using System.Drawing;
 
 using System.Text;
-using Microsoft.VisualBasic;
 
 namespace Dallaren_TestHarness
 {
@@ -171,13 +170,6 @@ namespace Dallaren_TestHarness
             // each copy, so the clipboard gets the trace's rows once.
             if (trAry.GetLength(0) > 0)
             {
-                PointF[] lines = new PointF[trAry.GetLength(0)];
-                for (int i = 0; i < trAry.GetLength(0); i++)
-                {
-                    lines[i].X = i;
-                    lines[i].Y = (float)trAry[i];
-                }
-
                 lstPP_GetTrace.Items.Add("  Idx      Amp(dBm)");
                 for (int i = 0; i < trAry.GetLength(0); i++)
                 {
@@ -185,9 +177,9 @@ namespace Dallaren_TestHarness
                     sb.Append(i);
                     // Each row is "index<TAB>value<LF>", so the text pastes into a spreadsheet as
                     // two columns.
-                    sb.Append(Convert.ToChar("\t"));
+                    sb.Append('\t');
                     sb.Append(trAry[i]);
-                    sb.Append(Convert.ToChar("\n"));
+                    sb.Append('\n');
                 }
             }
 
@@ -864,10 +856,6 @@ namespace Dallaren_TestHarness
                 }
 
                 gC.DrawLines(traceStyle, lines);
-
-                // The trace pen is already drawn and disposed of below, so setting its dash style
-                // here has no effect on the plot.
-                traceStyle.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
 
                 float num = 0;
 
