@@ -237,8 +237,8 @@ namespace Dallaren_TestHarness
 			int addr = currAddr;
 			// The combo index is cast straight to the enum, so the combo items must follow the
 			// enum's order. An index of -1, meaning nothing selected, is passed through unchanged.
-			LB_API2_Declarations.TRIGGER_OUT_MODE palTrg = (LB_API2_Declarations.TRIGGER_OUT_MODE)cboPP_SetTriggerOut.SelectedIndex;
-			int rslt = LB_API2_Declarations.PP_SetTriggerOut(addr, palTrg);
+			LB_API2_Declarations.TRIGGER_OUT_MODE trgOut = (LB_API2_Declarations.TRIGGER_OUT_MODE)cboPP_SetTriggerOut.SelectedIndex;
+			int rslt = LB_API2_Declarations.PP_SetTriggerOut(addr, trgOut);
 			if (rslt < 1)
 				lblPP_SetTriggerOut.Text = MSG_FAILED;
 			else
@@ -248,12 +248,12 @@ namespace Dallaren_TestHarness
 		private void btnPP_GetTriggerOut_Click(object sender, System.EventArgs e)
 		{
 			int addr = currAddr;
-			LB_API2_Declarations.TRIGGER_OUT_MODE palTrg = LB_API2_Declarations.TRIGGER_OUT_MODE.TRG_OUT_DISABLED;
-			int rslt = LB_API2_Declarations.PP_GetTriggerOut(addr, ref palTrg);
+			LB_API2_Declarations.TRIGGER_OUT_MODE trgOut = LB_API2_Declarations.TRIGGER_OUT_MODE.TRG_OUT_DISABLED;
+			int rslt = LB_API2_Declarations.PP_GetTriggerOut(addr, ref trgOut);
 			if (rslt < 1)
 				lblPP_GetTriggerOut.Text = MSG_FAILED;
 			else
-				lblPP_GetTriggerOut.Text = "Success: " + palTrg.ToString();
+				lblPP_GetTriggerOut.Text = "Success: " + trgOut.ToString();
 		}
 
 		private void btnPP_GetGateOverShoot_Click(object sender, System.EventArgs e)
@@ -344,7 +344,7 @@ namespace Dallaren_TestHarness
                     "   " + tx_sens.ToString ("####0") + "   " + freqstddevHI.ToString ("####0") + "   " + freqstddevLO.ToString ("####0") + "   " + freqstddevdiff.ToString ("####0");
 
 				if (chkLog2File.Checked) {
-					string Resultstr = txtPath.Text + "\\" + txtFileName.Text;
+					string logPath = txtPath.Text + "\\" + txtFileName.Text;
 					try {
 						System.IO.TextWriter outputWR;
 						// While the timer runs, a sweep starts with overWriteComplete false, so
@@ -352,12 +352,12 @@ namespace Dallaren_TestHarness
 						// appends. A single measurement follows the radio buttons instead.
 						if (tmrDiagCW.Enabled) {
 							//this will overwrite contents for a diag sweep
-							outputWR = new System.IO.StreamWriter (Resultstr, overWriteComplete);
+							outputWR = new System.IO.StreamWriter (logPath, overWriteComplete);
 							//now continue to store data at the end of the file
 							overWriteComplete = true;
 						} else {
 							//append or create new is specified by the radio buttons
-							outputWR = new System.IO.StreamWriter (Resultstr, rbAppend.Checked);
+							outputWR = new System.IO.StreamWriter (logPath, rbAppend.Checked);
 						}
 						// The date is written in year/day/month order, not year/month/day, so any
 						// parser of the log must read it the same way.
@@ -519,16 +519,16 @@ namespace Dallaren_TestHarness
 			double[] LSPwr = new double[126];
 			double[] HSTemp = new double[2];
 			double[] HSPwr = new double[126];
-			System.Text.StringBuilder sb = new System.Text.StringBuilder("");
+			System.Text.StringBuilder clipText = new System.Text.StringBuilder("");
 			rslt = LB_API2_Declarations.LB_DiagGetRawBuff(addr, LSTemp, LSPwr, HSTemp, HSPwr);
-			sb.Append(LSTemp[0].ToString("#####0")+"\n");
-			sb.Append(LSTemp[1].ToString("#####0")+"\n");
+			clipText.Append(LSTemp[0].ToString("#####0")+"\n");
+			clipText.Append(LSTemp[1].ToString("#####0")+"\n");
 			listBox1.Items.Add("LSTemp: " + LSTemp[0].ToString ("#####0") + MSG_4_SPC + LSTemp [1].ToString ("#####0"));
 			// The loop prints 8 values per row, at indices 0, 8, ..., 120. There are 126 values,
 			// so the last row, starting at 120, holds only 6 values (120 to 125). Reading i+6 or
 			// i+7 on that row would go past the end of the array.
 			for (long i = 0; i < 126; i += 8) {
-				sb.Append("LS " + i.ToString() + ":    " + LSPwr[i].ToString ("#####0") + "\n");
+				clipText.Append("LS " + i.ToString() + ":    " + LSPwr[i].ToString ("#####0") + "\n");
 				if (i < 120)
 					listBox1.Items.Add("LSPwr" + i.ToString ("000") + ":     " + LSPwr [i].ToString ("000000 ") + LSPwr [i + 1].ToString ("000000 ") +
 					LSPwr [i + 2].ToString ("000000 ") + LSPwr [i + 3].ToString ("000000 ") + LSPwr [i + 4].ToString ("000000 ") +
@@ -538,14 +538,14 @@ namespace Dallaren_TestHarness
 					LSPwr [i + 2].ToString ("000000 ") + LSPwr [i + 3].ToString ("000000 ") + LSPwr [i + 4].ToString ("000000 ") +
 					LSPwr [i + 5].ToString ("000000 "));
 			}
-			sb.Append(HSTemp[0].ToString("#####0")+"\n");
-			sb.Append(HSTemp[1].ToString("#####0")+"\n");
+			clipText.Append(HSTemp[0].ToString("#####0")+"\n");
+			clipText.Append(HSTemp[1].ToString("#####0")+"\n");
 			listBox1.Items.Add ("");
 			listBox1.Items.Add("HSTemp: " + HSTemp[0].ToString ("#####0") + MSG_4_SPC + HSTemp [1].ToString ("#####0"));
 			// This uses the same 8-per-row layout as the LS block, with a 6-value final row at
 			// index 120.
 			for (long i = 0; i < 126; i += 8) {
-				sb.Append(HSPwr[i].ToString ("#####0") + "\n");
+				clipText.Append(HSPwr[i].ToString ("#####0") + "\n");
 				if (i < 120)
 					listBox1.Items.Add("HSPwr" + i.ToString ("000") + ":    " + HSPwr [i].ToString ("000000 ") + HSPwr [i + 1].ToString ("000000 ") +
 					HSPwr [i + 2].ToString ("000000 ") + HSPwr [i + 3].ToString ("000000 ") + HSPwr [i + 4].ToString ("000000 ") +
@@ -557,7 +557,7 @@ namespace Dallaren_TestHarness
 			}
 			// Only every eighth sample goes to the clipboard text, while the list shows all 126.
 			System.Windows.Forms.Clipboard.Clear();
-			System.Windows.Forms.Clipboard.SetText(sb.ToString());
+			System.Windows.Forms.Clipboard.SetText(clipText.ToString());
 		}
 
 		private void btnGetDeltaMarkerTime_Click(object sender, System.EventArgs e)

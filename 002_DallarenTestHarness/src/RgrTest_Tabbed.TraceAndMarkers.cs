@@ -810,12 +810,12 @@ namespace Dallaren_TestHarness
         {
             int addr = currAddr;
             int idx = currMarkerIdx;
-            int retIsDSvalid = 0;
+            int isValid = 0;
             // Only the out-parameter is checked. If the call fails and leaves it at 0, the result
             // reads as an invalid position.
-            int retVal = LB_API2_Declarations.PP_MarkerPosIsValid(addr, idx, ref retIsDSvalid);
+            int retVal = LB_API2_Declarations.PP_MarkerPosIsValid(addr, idx, ref isValid);
 
-            if (retIsDSvalid == 0)
+            if (isValid == 0)
                 lblPP_MarkerPosIsValid.Text = "Pos = Invalid";
             else
                 lblPP_MarkerPosIsValid.Text = "Pos = Valid";
