@@ -60,7 +60,6 @@ Partial Public Class RgrTest_Tabbed
     ''' that act on the chosen sensor return early when it is False.
     ''' </summary>
     Private Function SelectionIsValidWithMessage() As Boolean
-        SelectionIsValidWithMessage = True
         SelectionIsValidWithMessage = SelectionIsValid()
         If (Not SelectionIsValidWithMessage) Then
             SelectionErrorMessage()
@@ -681,12 +680,12 @@ Partial Public Class RgrTest_Tabbed
     '   ' LB_SetAverages **********************************************************************************************************************
     Private Sub btnLB_SetAverages_Click(sender As Object, e As EventArgs) Handles btnLB_SetAverages.Click
         Dim iRet As Integer
-        Dim f As Double = 0
+        Dim numAvg As Double = 0
         If (IsNumeric(txtLB_SetAverages.Text)) Then
             ' The count goes through a Double, so fractional text such as 2.5 passes IsNumeric and
             ' is sent as typed.
-            f = txtLB_SetAverages.Text
-            iRet = LB_SetAverages(currAddr, f)
+            numAvg = txtLB_SetAverages.Text
+            iRet = LB_SetAverages(currAddr, numAvg)
             If (iRet > 0) Then
                 lblLB_SetAverages.Text = MSG_SUCCESS
             Else
