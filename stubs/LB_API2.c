@@ -1,7 +1,7 @@
 /*
  * LB_API2.c - a STAND-IN for the native RF power sensor driver library "LB_API2.dll" and for the
  * USB power sensors on it. These machines have no such device, so this file simulates it well
- * enough for both programs (001_VBNETExample, 002_DallarenTestHarness) to run their jobs.
+ * enough for both programs (VBNETExample, DallarenTestHarness) to run their jobs.
  * It is not the real driver; nothing in it comes from one.
  *
  * Build:   gcc -shared -fPIC -O2 -o stubs/libLB_API2.so stubs/LB_API2.c -lm
